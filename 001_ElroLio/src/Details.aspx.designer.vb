@@ -1,0 +1,104 @@
+Option Strict On
+Option Explicit On
+
+Partial Public Class Details
+
+    '''<summary>
+    '''Content1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected Content1 As Global.System.Web.UI.WebControls.Content
+
+    '''<summary>
+    '''DynamicDataManager1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected DynamicDataManager1 As Global.System.Web.DynamicData.DynamicDataManager
+
+    '''<summary>
+    '''ScriptManagerProxy1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected ScriptManagerProxy1 As Global.System.Web.UI.ScriptManagerProxy
+
+    '''<summary>
+    '''UpdatePanel1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected UpdatePanel1 As Global.System.Web.UI.UpdatePanel
+
+    '''<summary>
+    '''ValidationSummary1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected ValidationSummary1 As Global.System.Web.UI.WebControls.ValidationSummary
+
+    '''<summary>
+    '''DetailsViewValidator control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected DetailsViewValidator As Global.System.Web.DynamicData.DynamicValidator
+
+    '''<summary>
+    '''DetailsView1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected DetailsView1 As Global.System.Web.UI.WebControls.DetailsView
+
+    '''<summary>
+    '''EditHyperLink control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected EditHyperLink As Global.System.Web.UI.WebControls.HyperLink
+
+    '''<summary>
+    '''DeleteLinkButton control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected DeleteLinkButton As Global.System.Web.UI.WebControls.LinkButton
+
+    '''<summary>
+    '''DetailsDataSource control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected DetailsDataSource As Global.System.Web.UI.WebControls.EntityDataSource
+
+    '''<summary>
+    '''ListHyperLink control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected ListHyperLink As Global.System.Web.UI.WebControls.HyperLink
+End Class
