@@ -12,7 +12,7 @@ Public Class Global_asax
         Dim model As New MetaModel()
 
         ' Register the Entity Framework context class
-        model.RegisterContext(GetType(PubsEntities), New ContextConfiguration() With {.ScaffoldAllTables = True})
+        model.RegisterContext(New System.Web.UI.WebControls.EntityDataModelProvider(GetType(ObveVan.PubsEntities)), New ContextConfiguration() With {.ScaffoldAllTables = True})
 
         ' The following routes define the URLs of the web site.
         ' These routes make the URLs easier to read and have support for List/Details/Insert/Edit features.

@@ -58,7 +58,7 @@ namespace Xsp4StandIn
                 while (true)
                 {
                     HttpListenerContext context = listener.GetContext();
-                    ThreadPool.QueueUserWorkItem(_ => Serve(context));
+                    new Thread(() => Serve(context)).Start();
                 }
             }) { IsBackground = true }.Start();
         }
@@ -128,6 +128,14 @@ namespace Xsp4StandIn
         public override string GetUriPath() { return path; }
         public override string GetRawUrl() { return query.Length == 0 ? path : path + "?" + query; }
         public override string GetQueryString() { return query; }
+        // The path up to the first segment with an extension names the file; the rest is path info (e.g. /x.svc/titles).
+        public override string GetFilePath() { return path.Substring(0, path.Length - GetPathInfo().Length); }
+        public override string GetPathInfo()
+        {
+            int dot = path.IndexOf('.'), slash = dot < 0 ? -1 : path.IndexOf('/', dot);
+            return slash < 0 ? "" : path.Substring(slash);
+        }
+        public override string GetFilePathTranslated() { return Path.Combine(HttpRuntime.AppDomainAppPath, GetFilePath().TrimStart('/')); }
         public override string GetRemoteAddress() { return remote; }
         public override int GetLocalPort() { return port; }
         public override string GetKnownRequestHeader(int index) { return Header(GetKnownRequestHeaderName(index)); }
@@ -160,5 +168,6 @@ namespace Xsp4StandIn
         }
 
         public override void EndOfRequest() { Done.Set(); }
+        public override void CloseConnection() { Done.Set(); }
     }
 }

@@ -1,0 +1,1 @@
+<%@ Control Language="C#" Inherits="ElroLio.FilterUserControl" %><asp:Label ID="Label1" runat="server" AssociatedControlID="DropDownList1" /> <asp:DropDownList ID="DropDownList1" runat="server" AutoPostBack="true" OnSelectedIndexChanged="DropDownList1_SelectedIndexChanged" />

@@ -1,0 +1,1 @@
+<%@ Control Language="C#" Inherits="ElroLio.BooleanEditField" %><asp:CheckBox ID="CheckBox1" runat="server" />

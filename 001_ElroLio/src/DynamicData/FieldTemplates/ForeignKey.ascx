@@ -1,0 +1,1 @@
+<%@ Control Language="C#" Inherits="ElroLio.ForeignKeyField" %><asp:HyperLink ID="HyperLink1" runat="server" />

@@ -1,0 +1,1 @@
+<%@ Control Language="C#" Inherits="ElroLio.ForeignKeyEditField" %><asp:DropDownList ID="DropDownList1" runat="server" />

@@ -1,0 +1,1 @@
+<%@ Control Language="C#" Inherits="ElroLio.TextField" %><asp:Literal ID="Literal1" runat="server" Mode="Encode" />

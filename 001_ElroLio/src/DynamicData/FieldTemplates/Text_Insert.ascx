@@ -1,0 +1,1 @@
+<%@ Control Language="C#" Inherits="ElroLio.TextEditField" %><asp:TextBox ID="TextBox1" runat="server" /><asp:RequiredFieldValidator ID="RequiredFieldValidator1" runat="server" ControlToValidate="TextBox1" Display="Dynamic" Text="*" Enabled="false" />

@@ -1,0 +1,1 @@
+<%@ Application Language="C#" Inherits="ElroLio.Global_asax" %>
