@@ -31,6 +31,7 @@ Public Class Site
             End Try
             Threading.Thread.Sleep(200)
         Next
+        Dispose()
         Throw New TimeoutException("the site did not start")
     End Sub
 

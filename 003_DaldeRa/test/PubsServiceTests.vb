@@ -31,6 +31,7 @@ Public Class ServiceHost
             End Try
             Threading.Thread.Sleep(200)
         Next
+        Dispose()
         Throw New TimeoutException("the service did not start")
     End Sub
 
