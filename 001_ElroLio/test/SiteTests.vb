@@ -1,48 +1,14 @@
-' The web site through its running host: a copy of the built site (001_ElroLio/src) in a temporary folder, so the
-' SQL Server stand-in creates a new database under its App_Data, served by the xsp4 stand-in on a free loopback port.
+' The web site (001_ElroLio/src) through its running host (test/HostedSite.vb).
 ' Forms are posted the way a browser posts them: hidden fields, inputs and the __doPostBack target of a link.
 Public Class Site
-    Implements IDisposable
-
-    ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "pubssite-" & Guid.NewGuid().ToString("N"))
-    ReadOnly server As Process
-    ReadOnly root As String
+    Inherits HostedSite
 
     Public Sub New()
-        Dim here = AppDomain.CurrentDomain.BaseDirectory
-        Dim source = Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "src"))
-        For Each file In Directory.GetFiles(source, "*", SearchOption.AllDirectories)
-            Dim relative = file.Substring(source.Length + 1)
-            If relative.StartsWith("obj") OrElse relative.StartsWith("App_Data") OrElse relative.EndsWith(".vb") Then Continue For
-            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, relative)))
-            IO.File.Copy(file, Path.Combine(folder, relative))
-        Next
-        Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
-        root = "http://127.0.0.1:" & port
-        server = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --address 127.0.0.1 --port {1} --root ""{2}"" --nonstop",
-            Path.Combine(here, "Xsp4StandIn.exe"), port, folder)) With {.UseShellExecute = False})
-        For attempt = 1 To 150
-            Try
-                If Open("/jobs/List.aspx").Status = 200 Then Return
-            Catch e As WebException
-            End Try
-            Threading.Thread.Sleep(200)
-        Next
-        Dispose()
-        Throw New TimeoutException("the site did not start")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        server.Kill()
-        server.WaitForExit()
-        Directory.Delete(folder, True)
+        MyBase.New("/jobs/List.aspx")
     End Sub
 
     Public Function Open(path As String) As (Status As Integer, Text As String, Location As String)
-        Return Send(CType(WebRequest.Create(root & path), HttpWebRequest))
+        Return Send(CType(WebRequest.Create(Root & path), HttpWebRequest))
     End Function
 
     ' Posts the page's form back as a browser does when the link with the given text is clicked; fields maps a
@@ -67,26 +33,13 @@ Public Class Site
         form("__EVENTTARGET") = link.Groups(1).Value
         form("__EVENTARGUMENT") = WebUtility.HtmlDecode(link.Groups(2).Value)
         Dim body = String.Join("&", form.Select(Function(f) Uri.EscapeDataString(f.Key) & "=" & Uri.EscapeDataString(f.Value)))
-        Dim request = CType(WebRequest.Create(root & path), HttpWebRequest)
+        Dim request = CType(WebRequest.Create(Root & path), HttpWebRequest)
         request.Method = "POST"
         request.ContentType = "application/x-www-form-urlencoded"
         Using writer As New StreamWriter(request.GetRequestStream())
             writer.Write(body)
         End Using
         Return Send(request)
-    End Function
-
-    Shared Function Send(request As HttpWebRequest) As (Status As Integer, Text As String, Location As String)
-        request.AllowAutoRedirect = False
-        Dim response As HttpWebResponse
-        Try
-            response = CType(request.GetResponse(), HttpWebResponse)
-        Catch e As WebException When e.Response IsNot Nothing
-            response = CType(e.Response, HttpWebResponse)
-        End Try
-        Using reader As New StreamReader(response.GetResponseStream())
-            Return (CInt(response.StatusCode), reader.ReadToEnd(), response.Headers("Location"))
-        End Using
     End Function
 End Class
 

@@ -1,50 +1,15 @@
-' The data service through its running host: a copy of the built site (003_DaldeRa/src) in a temporary folder, so the
-' SQL Server stand-in creates a new database under its App_Data, served by the xsp4 stand-in on a free loopback port.
+' The data service (003_DaldeRa/src) through its running host (test/HostedSite.vb).
 Public Class ServiceHost
-    Implements IDisposable
-
-    ReadOnly site As String = Path.Combine(Path.GetTempPath(), "pubsservice-" & Guid.NewGuid().ToString("N"))
-    ReadOnly server As Process
-    Public ReadOnly Root As String
+    Inherits HostedSite
 
     Public Sub New()
-        Dim here = AppDomain.CurrentDomain.BaseDirectory
-        Dim source = Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "src"))
-        Directory.CreateDirectory(Path.Combine(site, "bin"))
-        For Each name In {"PubsService.svc", "Web.config"}
-            File.Copy(Path.Combine(source, name), Path.Combine(site, name))
-        Next
-        For Each file In Directory.GetFiles(Path.Combine(source, "bin"))
-            IO.File.Copy(file, Path.Combine(site, "bin", Path.GetFileName(file)))
-        Next
-        Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
-        Root = "http://127.0.0.1:" & port & "/PubsService.svc/"
-        server = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --address 127.0.0.1 --port {1} --root ""{2}"" --nonstop",
-            Path.Combine(here, "Xsp4StandIn.exe"), port, site)) With {.UseShellExecute = False})
-        For attempt = 1 To 100
-            Try
-                If Send(Me, "GET", "").Status = 200 Then Return
-            Catch e As WebException
-            End Try
-            Threading.Thread.Sleep(200)
-        Next
-        Dispose()
-        Throw New TimeoutException("the service did not start")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        server.Kill()
-        server.WaitForExit()
-        Directory.Delete(site, True)
+        MyBase.New("/PubsService.svc/")
     End Sub
 End Class
 
 Public Module Http
-    Public Function Send(host As ServiceHost, method As String, path As String, Optional body As String = Nothing) As (Status As Integer, Text As String)
-        Dim request = CType(WebRequest.Create(host.Root & path), HttpWebRequest)
+    Public Function Send(host As ServiceHost, method As String, path As String, Optional body As String = Nothing) As (Status As Integer, Text As String, Location As String)
+        Dim request = CType(WebRequest.Create(host.Root & "/PubsService.svc/" & path), HttpWebRequest)
         request.Method = method
         If body IsNot Nothing Then
             request.ContentType = "application/json"
@@ -52,15 +17,7 @@ Public Module Http
                 writer.Write(body)
             End Using
         End If
-        Dim response As HttpWebResponse
-        Try
-            response = CType(request.GetResponse(), HttpWebResponse)
-        Catch e As WebException When e.Response IsNot Nothing
-            response = CType(e.Response, HttpWebResponse)
-        End Try
-        Using reader As New StreamReader(response.GetResponseStream())
-            Return (CInt(response.StatusCode), reader.ReadToEnd())
-        End Using
+        Return HostedSite.Send(request)
     End Function
 
     Public Function Json(text As String) As Object
