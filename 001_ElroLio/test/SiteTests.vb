@@ -71,7 +71,7 @@ Public Class SiteTests
 
         Dim details = site.Open("/titles/Details.aspx?title_id=LK1001").Text
         Assert.Contains("Night Lake", details)
-        Assert.Contains("href=""/publishers/Details.aspx?pub_id=9901""", details)
+        Assert.Contains("href=""/publishers/Details.aspx?pub_id=9901"">Lakeside Press</a>", details)
 
         Dim edit = site.Open("/titles/Edit.aspx?title_id=LK1001")
         Dim updated = site.Click("/titles/Edit.aspx?title_id=LK1001", edit.Text, "Update", New Dictionary(Of String, String) From {{"price", "12.50"}})
