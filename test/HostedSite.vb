@@ -1,10 +1,11 @@
 ' A built web folder (001_ElroLio/src or 003_DaldeRa/src) served for the tests: copied to a temporary folder, so the
-' SQL Server stand-in creates a new database under its App_Data, and served by the xsp4 stand-in on a free loopback port.
+' SQL Server stand-in creates a new database under its App_Data, and served as the README starts it (fastcgi-mono-server4
+' behind nginx with the repository's nginx.conf), on free loopback ports.
 Public Class HostedSite
     Implements IDisposable
 
     ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "pubs-" & Guid.NewGuid().ToString("N"))
-    ReadOnly server As Process
+    ReadOnly server, proxy As Process
     Public ReadOnly Root As String
 
     ' probe: a page that answers 200 once the site runs.
@@ -17,13 +18,19 @@ Public Class HostedSite
             Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, relative)))
             IO.File.Copy(file, Path.Combine(folder, relative))
         Next
-        Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
-        Root = "http://127.0.0.1:" & port
-        server = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --address 127.0.0.1 --port {1} --root ""{2}"" --nonstop",
-            Path.Combine(here, "Xsp4StandIn.exe"), port, folder)) With {.UseShellExecute = False})
+        ' nginx.conf with every port moved to a free one and this part's root moved to the copy.
+        Dim part = Path.GetFileName(Path.GetDirectoryName(source))
+        Dim config = IO.File.ReadAllText(Path.Combine(source, "..", "..", "nginx.conf"))
+        Dim ours = Regex.Match(config, "listen (127\.0\.0\.1:\d+);\s+root " & part & "/src;.*?fastcgi_pass (127\.0\.0\.1:\d+);", RegexOptions.Singleline)
+        Dim ports As New Dictionary(Of String, String)
+        config = Regex.Replace(config, "127\.0\.0\.1:\d+", Function(m)
+                                                                 If Not ports.ContainsKey(m.Value) Then ports(m.Value) = "127.0.0.1:" & FreePort()
+                                                                 Return ports(m.Value)
+                                                             End Function)
+        IO.File.WriteAllText(Path.Combine(folder, "nginx.conf"), config.Replace("root " & part & "/src;", "root " & folder & ";"))
+        Root = "http://" & ports(ours.Groups(1).Value)
+        server = Start("fastcgi-mono-server4", String.Format("/applications=/:""{0}"" /socket=tcp:{1}", folder, ports(ours.Groups(2).Value)))
+        proxy = Start("nginx", String.Format("-p ""{0}"" -c nginx.conf -g ""daemon off;""", folder))
         For attempt = 1 To 150
             Try
                 If Send(CType(WebRequest.Create(Root & probe), HttpWebRequest)).Status = 200 Then Return
@@ -35,7 +42,20 @@ Public Class HostedSite
         Throw New TimeoutException("the site did not start")
     End Sub
 
+    Shared Function FreePort() As Integer
+        Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        FreePort = CType(listener.LocalEndpoint, IPEndPoint).Port
+        listener.Stop()
+    End Function
+
+    Shared Function Start(file As String, arguments As String) As Process
+        Return Process.Start(New ProcessStartInfo(file, arguments) With {.UseShellExecute = False})
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        Start("nginx", String.Format("-p ""{0}"" -c nginx.conf -s stop", folder)).WaitForExit()
+        proxy.WaitForExit()
         server.Kill()
         server.WaitForExit()
         Directory.Delete(folder, True)
