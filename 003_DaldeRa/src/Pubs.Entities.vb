@@ -129,7 +129,7 @@ Public Class sales
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__sales__stor_id__0AD2A005", "stores")> _
     Public Property stores() As stores
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of stores)("PubsModel.FK__sales__stor_id__0AD2A005", "stores").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of stores)("PubsModel.FK__sales__stor_id__0AD2A005", "stores").Value
         End Get
         Set
             CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of stores)("PubsModel.FK__sales__stor_id__0AD2A005", "stores").Value = value
@@ -140,7 +140,7 @@ Public Class sales
      DataMemberAttribute()> _
     Public Property storesReference() As EntityReference(Of stores)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of stores)("PubsModel.FK__sales__stor_id__0AD2A005", "stores")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of stores)("PubsModel.FK__sales__stor_id__0AD2A005", "stores")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -155,7 +155,7 @@ Public Class sales
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__sales__title_id__0BC6C43E", "titles")> _
     Public Property titles() As titles
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__sales__title_id__0BC6C43E", "titles").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__sales__title_id__0BC6C43E", "titles").Value
         End Get
         Set
             CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__sales__title_id__0BC6C43E", "titles").Value = value
@@ -166,7 +166,7 @@ Public Class sales
      DataMemberAttribute()> _
     Public Property titlesReference() As EntityReference(Of titles)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__sales__title_id__0BC6C43E", "titles")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__sales__title_id__0BC6C43E", "titles")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -214,7 +214,7 @@ Public Class stores
 
     <EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), _
      DataMemberAttribute()> _
-    Public Property [state]() As String
+    Public Property state() As String
         Get
             Return Me._state
         End Get
@@ -291,7 +291,7 @@ Public Class stores
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__discounts__stor___0F975522", "discounts")> _
     Public Property discounts() As EntityCollection(Of discounts)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of discounts)("PubsModel.FK__discounts__stor___0F975522", "discounts")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of discounts)("PubsModel.FK__discounts__stor___0F975522", "discounts")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -306,7 +306,7 @@ Public Class stores
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__sales__stor_id__0AD2A005", "sales")> _
     Public Property sales() As EntityCollection(Of sales)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of sales)("PubsModel.FK__sales__stor_id__0AD2A005", "sales")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of sales)("PubsModel.FK__sales__stor_id__0AD2A005", "sales")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -502,7 +502,7 @@ Public Class titleauthor
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__titleauth__au_id__0519C6AF", "authors")> _
     Public Property authors() As authors
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of authors)("PubsModel.FK__titleauth__au_id__0519C6AF", "authors").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of authors)("PubsModel.FK__titleauth__au_id__0519C6AF", "authors").Value
         End Get
         Set
             CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of authors)("PubsModel.FK__titleauth__au_id__0519C6AF", "authors").Value = value
@@ -513,7 +513,7 @@ Public Class titleauthor
      DataMemberAttribute()> _
     Public Property authorsReference() As EntityReference(Of authors)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of authors)("PubsModel.FK__titleauth__au_id__0519C6AF", "authors")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of authors)("PubsModel.FK__titleauth__au_id__0519C6AF", "authors")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -528,7 +528,7 @@ Public Class titleauthor
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__titleauth__title__060DEAE8", "titles")> _
     Public Property titles() As titles
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__titleauth__title__060DEAE8", "titles").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__titleauth__title__060DEAE8", "titles").Value
         End Get
         Set
             CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__titleauth__title__060DEAE8", "titles").Value = value
@@ -539,7 +539,7 @@ Public Class titleauthor
      DataMemberAttribute()> _
     Public Property titlesReference() As EntityReference(Of titles)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__titleauth__title__060DEAE8", "titles")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of titles)("PubsModel.FK__titleauth__title__060DEAE8", "titles")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -712,7 +712,7 @@ Public Class titles
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__titles__pub_id__014935CB", "publishers")> _
     Public Property publishers() As publishers
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of publishers)("PubsModel.FK__titles__pub_id__014935CB", "publishers").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publishers)("PubsModel.FK__titles__pub_id__014935CB", "publishers").Value
         End Get
         Set
             CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publishers)("PubsModel.FK__titles__pub_id__014935CB", "publishers").Value = value
@@ -723,7 +723,7 @@ Public Class titles
      DataMemberAttribute()> _
     Public Property publishersReference() As EntityReference(Of publishers)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of publishers)("PubsModel.FK__titles__pub_id__014935CB", "publishers")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publishers)("PubsModel.FK__titles__pub_id__014935CB", "publishers")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -738,7 +738,7 @@ Public Class titles
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__roysched__title___0DAF0CB0", "roysched")> _
     Public Property roysched() As roysched
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of roysched)("PubsModel.FK__roysched__title___0DAF0CB0", "roysched").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of roysched)("PubsModel.FK__roysched__title___0DAF0CB0", "roysched").Value
         End Get
         Set
             CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of roysched)("PubsModel.FK__roysched__title___0DAF0CB0", "roysched").Value = value
@@ -749,7 +749,7 @@ Public Class titles
      DataMemberAttribute()> _
     Public Property royschedReference() As EntityReference(Of roysched)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of roysched)("PubsModel.FK__roysched__title___0DAF0CB0", "roysched")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of roysched)("PubsModel.FK__roysched__title___0DAF0CB0", "roysched")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -764,7 +764,7 @@ Public Class titles
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__sales__title_id__0BC6C43E", "sales")> _
     Public Property sales() As EntityCollection(Of sales)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of sales)("PubsModel.FK__sales__title_id__0BC6C43E", "sales")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of sales)("PubsModel.FK__sales__title_id__0BC6C43E", "sales")
         End Get
         Set
             If (value IsNot Nothing) Then
@@ -779,7 +779,7 @@ Public Class titles
      EdmRelationshipNavigationPropertyAttribute("PubsModel", "FK__titleauth__title__060DEAE8", "titleauthor")> _
     Public Property titleauthor() As EntityCollection(Of titleauthor)
         Get
-            Return (CType(Me, IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of titleauthor)("PubsModel.FK__titleauth__title__060DEAE8", "titleauthor")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of titleauthor)("PubsModel.FK__titleauth__title__060DEAE8", "titleauthor")
         End Get
         Set
             If (value IsNot Nothing) Then
