@@ -17,7 +17,6 @@ Partial Public Class ListDetails
         Dim table As MetaTable = GridDataSource.GetTable()
         Title = table.DisplayName
 
-        ' Disable various options if the table is readonly
         GridDataSource.Include = table.ForeignKeyColumnsNames
         DetailsDataSource.Include = table.ForeignKeyColumnsNames
         ' A read-only table offers no details panel and no select, edit or delete buttons.
@@ -107,7 +106,7 @@ Partial Public Class ListDetails
         For Each ctrl As Control In row.Cells(0).Controls
             If TypeOf ctrl Is LinkButton Then
                 Dim button As LinkButton = CType(ctrl, LinkButton)
-                If button.CommandName = "Delete" Then
+                If button.CommandName = DataControlCommands.DeleteCommandName Then
                     button.OnClientClick = "return confirm('Are you sure you want to delete this item?');"
                 End If
             End If
