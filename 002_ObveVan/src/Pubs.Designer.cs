@@ -51,7 +51,7 @@ namespace ObveVan {
         partial void OnContextCreated();
         #endregion
     
-        #region ObjectSet Properties
+        #region ObjectQuery Properties
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -237,84 +237,84 @@ namespace ObveVan {
         #region AddTo Methods
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the authors EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the authors EntitySet.
         /// </summary>
         public void AddToauthors(authors authors) {
             base.AddObject("authors", authors);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the discounts EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the discounts EntitySet.
         /// </summary>
         public void AddTodiscounts(discounts discounts) {
             base.AddObject("discounts", discounts);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the employee EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the employee EntitySet.
         /// </summary>
         public void AddToemployee(employee employee) {
             base.AddObject("employee", employee);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the jobs EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the jobs EntitySet.
         /// </summary>
         public void AddTojobs(jobs jobs) {
             base.AddObject("jobs", jobs);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the pub_info EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the pub_info EntitySet.
         /// </summary>
         public void AddTopub_info(pub_info pub_info) {
             base.AddObject("pub_info", pub_info);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the publishers EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the publishers EntitySet.
         /// </summary>
         public void AddTopublishers(publishers publishers) {
             base.AddObject("publishers", publishers);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the roysched EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the roysched EntitySet.
         /// </summary>
         public void AddToroysched(roysched roysched) {
             base.AddObject("roysched", roysched);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the sales EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the sales EntitySet.
         /// </summary>
         public void AddTosales(sales sales) {
             base.AddObject("sales", sales);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the stores EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the stores EntitySet.
         /// </summary>
         public void AddTostores(stores stores) {
             base.AddObject("stores", stores);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the sysdiagrams EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the sysdiagrams EntitySet.
         /// </summary>
         public void AddTosysdiagrams(sysdiagrams sysdiagrams) {
             base.AddObject("sysdiagrams", sysdiagrams);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the titleauthor EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the titleauthor EntitySet.
         /// </summary>
         public void AddTotitleauthor(titleauthor titleauthor) {
             base.AddObject("titleauthor", titleauthor);
         }
     
         /// <summary>
-        /// Deprecated Method for adding a new object to the titles EntitySet. Consider using the .Add method of the associated ObjectSet&lt;T&gt; property instead.
+        /// Method for adding a new object to the titles EntitySet.
         /// </summary>
         public void AddTotitles(titles titles) {
             base.AddObject("titles", titles);
