@@ -49,8 +49,9 @@ Partial Public Class authors
         Set
             ' ReportPropertyChanging must run before the field changes so the change tracker can
             ' record the old value. ReportPropertyChanged must run after it so the property is
-            ' marked modified. Dropping or swapping either call leaves an attached entity without
-            ' this column in its next update.
+            ' marked modified. Without ReportPropertyChanged an attached entity leaves this column
+            ' out of its next update; ReportPropertyChanged with no ReportPropertyChanging before it
+            ' throws.
             Me.ReportPropertyChanging("address")
             ' True allows Nothing, matching the nullable default of the attribute above.
             Me._address = StructuralObject.SetValidValue(value, True)

@@ -12,7 +12,7 @@ Imports System.Xml.Serialization
 
 ''' <summary>
 ''' A book record keyed on title_id. With IsReference, the data contract serializer writes the
-''' links to sales, authors, publishers and roysched without looping back through this title.
+''' links to sales, titleauthor, publishers and roysched without looping back through this title.
 ''' </summary>
 <Serializable(),  _
  DataContractAttribute(IsReference:=True), _
